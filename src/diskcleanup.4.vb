@@ -4,21 +4,11 @@ Imports System.Environment
 Imports System.Threading
 Imports DevExpress.XtraEditors
 Imports udefrag_wrapper
-Imports VALDETIALibrary
-Imports VALDETIALibrary.valdetiaMod_Array
-Imports VALDETIALibrary.File
-Imports VALDETIALibrary.Folder
-Imports VALDETIALibrary.Directory
-Imports VALDETIALibrary.Registry
-Imports VALDETIALibrary.VALDETIA
-Imports VALDETIALibrary.VALDETIA.Common
-Imports VALDETIALibrary.VALDETIA.Registry
-Imports VALDETIALibrary.valdetiaMsg
-Imports VALDETIALibrary.Common
-Imports VALDETIALibrary.valdetiaERR
-Imports VALDETIALibrary.valdetiaPATH
-Imports VALDETIALibrary.valdetiaINFO
-Imports VALDETIALibrary.valdetiaSTR
+Imports DDXLibrary
+Imports DDXLibrary.DDX
+Imports DDXLibrary.DDX.Common
+Imports DDXLibrary.DDX.Registry
+Imports DDXLibrary.ddxMsg
 Imports System.Math
 Imports DevExpress.XtraNavBar
 Imports LidorSystems.IntegralUI
@@ -109,7 +99,7 @@ Partial Public Class diskcleanup
                 'Defines the message to display in the message box
                 message = CType(RichListView3.SelectedItem.SubItems(1), LidorSystems.IntegralUI.Lists.ListBaseSubItem).Text
 
-                valdetiaMsg.DisplayLocal("   " & title & vbNewLine & vbNewLine & "   is " & message, "Fragmentation", 0, VALDETIA.Common.GetFileImage("res_info_32x32"), MessageBoxDefaultButton.Button1, "OK", "OK", "OK")
+                ddxMsg.DisplayLocal("   " & title & vbNewLine & vbNewLine & "   is " & message, "Fragmentation", 0, DDX.Common.GetFileImage("res_info_32x32"), MessageBoxDefaultButton.Button1, "OK", "OK", "OK")
             End If
         Catch ex As Exception
             MsgBox("Please select an item from the list to view a detailed description of the problems discovered.", MsgBoxStyle.Information, "Select an Item")
