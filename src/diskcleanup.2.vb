@@ -95,8 +95,6 @@ Partial Public Class diskcleanup
             NeedtoWait = True
             Progressbar_AnalyzeDrive.Position = 0
             Application.DoEvents()
-            ' Clear any earlier cancel, or the terminate callback would stop this run at once.
-            _terminate = False
             RichlistView2.Items(CurrentHive).SubItems(1).Text = "Analyzing Fragmentation"
             Application.DoEvents()
             Dim max As Double = udefrag_wrapper.Udefrag.AnalyzeVolume(DriveCurrentScan, New udefrag_wrapper.UdefragCallbackDelegate(AddressOf update_analyze), New udefrag_wrapper.UdefragTerminateDelegate(AddressOf terminate))
@@ -377,7 +375,6 @@ SKIPP:
             Select Case ImageComboBoxEdit1.SelectedIndex
                 Case 0 'Analyze
                 Case 1 'Skip Analyze
-                    ' Nothing here resets SkipDefrag back to False.
                     SkipDefrag = True
                 ' Index 2 stops before any drive is scanned.
                 Case 2 'Leave alone

@@ -365,6 +365,7 @@ skipfrag:
     ''' </summary>
     Private Sub PREPAREEVERYTHING()
         _terminate = False
+        SkipDefrag = False
         Call ClearScannedArrays()
         DriveToScan.Clear()
         DrivetoScanType.Clear()

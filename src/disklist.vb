@@ -29,9 +29,9 @@ Public Class disklist
         ' Layout is held until all rows are added instead of being redone after each one.
         RichListView1.SuspendLayout()
 
-        ' One pass per scan category: backups, logs, memory dumps, temporary files, then help temp
-        ' files.
-        For x As Integer = 0 To 4
+        ' One pass per scan category: backups, logs, memory dumps, temporary files, help temp
+        ' files, then the recycle bin.
+        For x As Integer = 0 To 5
 
             Dim Arr_Files As ArrayList = Nothing, Arr_Folder As ArrayList = Nothing
             Dim Arr_Length As ArrayList = Nothing, Arr_Mime As ArrayList = Nothing, Arr_Enabled As ArrayList = Nothing

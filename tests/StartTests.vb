@@ -1,0 +1,17 @@
+Public Class StartTests
+    <Fact>
+    Public Sub Start_ListsEachDrive_AndShowsTheUnregisteredState()
+        Using w As New Wizard()
+            Dim rows As List(Of String) = w.Rows(w.Form.RichListView1)
+            For Each drive As DriveInfo In DriveInfo.GetDrives().Where(Function(d) d.DriveType = DriveType.Fixed)
+                Dim label As String = If(drive.VolumeLabel = "", "Local Disk", drive.VolumeLabel)
+                Assert.Contains(rows, Function(r) r.StartsWith(label & " (" & drive.Name & ") | " & DDXLibrary.DDX.Common.ConvertBytes(drive.TotalSize, 2, True) & " | "))
+            Next
+            Assert.True(w.Form.btn_register1.Visible)
+            Assert.Equal("Register", w.Form.btn_register1.Text)
+            Using designed As New diskcleanup()
+                Assert.Equal(designed.Text, w.Form.Text)
+            End Using
+        End Using
+    End Sub
+End Class
