@@ -67,8 +67,16 @@ Namespace DDXLibrary.DDX
             Return Icon.FromHandle(New Bitmap(Picture).GetHicon())
         End Function
 
+        ''' <summary>
+        ''' Opens the address in the desktop's browser; on Unix through xdg-open, as Mono's shell
+        ''' execute doesn't hand an address on.
+        ''' </summary>
         Public Shared Sub BrowseTo(ByVal URL As String, ByVal Arguments As String, ByVal NewWindow As Boolean)
-            Diagnostics.Process.Start(URL)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Diagnostics.Process.Start("xdg-open", URL)
+            Else
+                Diagnostics.Process.Start(URL)
+            End If
         End Sub
 
         ''' <summary>

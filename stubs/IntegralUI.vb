@@ -259,6 +259,8 @@ Namespace LidorSystems.IntegralUI.Lists
             Items = New LidorSystems.IntegralUI.Lists.ListViewItemCollection(Me)
             View = System.Windows.Forms.View.Details
             FullRowSelect = True
+            ' Mono's ListView stands items under their group's header only with visual styles on.
+            Application.EnableVisualStyles()
         End Sub
 
         Friend ReadOnly Property NativeColumns As ColumnHeaderCollection
