@@ -473,11 +473,6 @@ Namespace DevExpress.XtraBars
 
     Public Class ItemClickEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Item As BarItem
-
-        Public Sub New(ByVal item As BarItem)
-            Me.Item = item
-        End Sub
     End Class
 
     Public Delegate Sub ItemClickEventHandler(ByVal sender As Object, ByVal e As ItemClickEventArgs)
@@ -539,8 +534,8 @@ Namespace DevExpress.XtraBars
             MyBase.New(New ToolStripControlHost(New CheckBox With {.AutoSize = True, .BackColor = Color.Transparent}))
             Box = CType(CType(ToolItem, ToolStripControlHost).Control, CheckBox)
             AddHandler Box.Click, Sub()
-                                      RaiseEvent CheckedChanged(Me, New ItemClickEventArgs(Me))
-                                      RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me))
+                                      RaiseEvent CheckedChanged(Me, New ItemClickEventArgs())
+                                      RaiseEvent ItemClick(Me, New ItemClickEventArgs())
                                   End Sub
         End Sub
 
@@ -551,7 +546,7 @@ Namespace DevExpress.XtraBars
             Set(ByVal value As Boolean)
                 If value = Box.Checked Then Return
                 Box.Checked = value
-                RaiseEvent CheckedChanged(Me, New ItemClickEventArgs(Me))
+                RaiseEvent CheckedChanged(Me, New ItemClickEventArgs())
             End Set
         End Property
     End Class

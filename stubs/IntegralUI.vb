@@ -7,11 +7,6 @@
 Namespace LidorSystems.IntegralUI
     Public Class ObjectEventArgs
         Inherits EventArgs
-        Public ReadOnly Property [Object] As Object
-
-        Public Sub New(ByVal obj As Object)
-            [Object] = obj
-        End Sub
     End Class
 End Namespace
 
@@ -308,7 +303,7 @@ Namespace LidorSystems.IntegralUI.Lists
 
         Protected Overrides Sub OnColumnWidthChanged(ByVal e As ColumnWidthChangedEventArgs)
             MyBase.OnColumnWidthChanged(e)
-            RaiseEvent ColumnResized(Me, New LidorSystems.IntegralUI.ObjectEventArgs(MyBase.Columns(e.ColumnIndex)))
+            RaiseEvent ColumnResized(Me, New LidorSystems.IntegralUI.ObjectEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -103,10 +103,11 @@ Public Class Wizard
     End Function
 
     ''' <summary>
-    ''' A mouse click on a check box, such as the status bar's Exit Upon Completion.
+    ''' What a mouse click raises on a control that has no PerformClick: OnClick on a check box,
+    ''' such as the status bar's Exit Upon Completion, OnLinkClicked on a link.
     ''' </summary>
-    Public Shared Sub Click(ByVal box As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    Public Shared Sub Click(ByVal target As Control, Optional ByVal handler As String = "OnClick", Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {If(e, EventArgs.Empty)})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

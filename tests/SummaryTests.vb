@@ -33,7 +33,7 @@ Public Class SummaryTests
     End Sub
 
     Private Shared Sub Click(ByVal w As Wizard)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.Form.LinkLabel3, {New LinkLabelLinkClickedEventArgs(w.Form.LinkLabel3.Links(0))})
+        Wizard.Click(w.Form.LinkLabel3, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(w.Form.LinkLabel3.Links(0)))
     End Sub
 
     <Fact>
