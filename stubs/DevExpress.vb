@@ -4,6 +4,26 @@
 ' Styling that the designers set (look and feel, skins, appearance, borders, label lines,
 ' animation) is kept and ignored.
 
+Namespace DevExpress
+    ''' <summary>
+    ''' A component that the designer adds to the form's container and may initialise.
+    ''' </summary>
+    Public Class ContainedComponent
+        Inherits Component
+        Implements ISupportInitialize
+
+        Public Sub New(ByVal container As IContainer)
+            container.Add(Me)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+End Namespace
+
 Namespace DevExpress.LookAndFeel
     Public Class UserLookAndFeel
         Public Property SkinName As String
@@ -15,11 +35,11 @@ Namespace DevExpress.LookAndFeel
     End Class
 
     Public Class DefaultLookAndFeel
-        Inherits Component
+        Inherits ContainedComponent
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
 
         Public Sub New(ByVal container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
     End Class
 End Namespace
@@ -72,28 +92,21 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class ImageCollection
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits ContainedComponent
         Public Property ImageStream As ImageCollectionStreamer
 
         Public Sub New(ByVal container As IContainer)
-            container.Add(Me)
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            MyBase.New(container)
         End Sub
     End Class
 
     Public Class ToolTipController
-        Inherits Component
+        Inherits ContainedComponent
         Private ReadOnly Tips As New ToolTip
         Public Property AllowHtmlText As Boolean
 
         Public Sub New(ByVal container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
 
         Public Sub SetToolTip(ByVal control As Control, ByVal text As String)
@@ -585,8 +598,7 @@ Namespace DevExpress.XtraBars
     ''' At EndInit, the status bar's linked items stand in a StatusStrip along the bottom of Form.
     ''' </summary>
     Public Class BarManager
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits ContainedComponent
         Public ReadOnly Property Bars As New List(Of Bar)
         Public ReadOnly Property DockControls As New List(Of BarDockControl)
         Public ReadOnly Property Items As New List(Of BarItem)
@@ -595,13 +607,10 @@ Namespace DevExpress.XtraBars
         Public Property StatusBar As Bar
 
         Public Sub New(ByVal container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
 
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        Public Overrides Sub EndInit()
             Dim strip As New StatusStrip With {.Font = Form.Font}
             For Each link As LinkPersistInfo In StatusBar.LinksPersistInfo
                 link.Item.ToolItem.Size = link.Item.ToolItem.GetPreferredSize(Size.Empty)

@@ -56,6 +56,15 @@ Public Class Wizard
     End Function
 
     ''' <summary>
+    ''' Makes the files, gives the wizard the temp folder as its drive and scans it.
+    ''' </summary>
+    Public Function ScanFiles(ByVal action As Integer) As String
+        ScanFiles = MakeFiles()
+        UseDrives(Root)
+        Scan(action)
+    End Function
+
+    ''' <summary>
     ''' Chooses the action, presses Next and waits for the summary page.
     ''' </summary>
     Public Sub Scan(ByVal action As Integer)

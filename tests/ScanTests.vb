@@ -13,9 +13,7 @@ Public Class ScanTests
     <Fact>
     Public Sub Scan_SortsFilesIntoCategories_AndSumsThem()
         Using w As New Wizard()
-            w.UseDrives(w.Root)
-            w.MakeFiles()
-            w.Scan(1)
+            w.ScanFiles(1)
             Assert.Equal({"7 Unneeded Files | 1.75 KB Total Recoverable Space"}, w.Rows(w.Form.RichListView3))
             Assert.Equal({"a.bak", "b.log", "c.dmp", "d.gid", "scratch.dat", "e.tmp", "f.txt"},
                          {Array_Backups, Array_Logs, Array_MemDump, Array_TempHelp, Array_Temp, Array_Recycle}.SelectMany(Function(a) a.Cast(Of String)()))

@@ -11,9 +11,7 @@ Public Class SummaryTests
     <Fact>
     Public Sub Details_OpenTheFilesList_OrTellTheDrive_OrAskForARow()
         Using w As New Wizard()
-            Dim folder As String = w.MakeFiles()
-            w.UseDrives(w.Root)
-            w.Scan(0)
+            Dim folder As String = w.ScanFiles(0)
             Dim files As List(Of String) = Nothing
             Dim list As New Wizard.Answer("List of Discovered Files", "Close", Sub(f) files = w.Rows(CType(f, disklist).RichListView1))
             SelectRow(w, 0)
@@ -39,9 +37,7 @@ Public Class SummaryTests
     <Fact>
     Public Sub Finish_Unregistered_OffersThePro_AndNoLeavesTheSummary()
         Using w As New Wizard()
-            Dim folder As String = w.MakeFiles()
-            w.UseDrives(w.Root)
-            w.Scan(1)
+            Dim folder As String = w.ScanFiles(1)
             Dim offer As New Wizard.Answer("Pro Edition Required", "No")
             w.Form.btn_finish.PerformClick()
             Assert.True(offer.Seen)
@@ -54,9 +50,7 @@ Public Class SummaryTests
     <Fact>
     Public Sub Back_FromTheSummary_DropsTheResults()
         Using w As New Wizard()
-            w.MakeFiles()
-            w.UseDrives(w.Root)
-            w.Scan(1)
+            w.ScanFiles(1)
             Dim ask As New Wizard.Answer("Go Back?", "Go Back")
             w.Form.SimpleButton10.PerformClick()
             Assert.True(ask.Seen)
