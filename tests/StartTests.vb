@@ -14,4 +14,17 @@ Public Class StartTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SelectNone_AndSelectAll_ChangeEveryDrive()
+        Using w As New Wizard()
+            w.UseDrives(w.Root, Path.Combine(w.Root, "other"))
+            Wizard.Click(w.Form.CheckEdit2)
+            Assert.All(w.Form.RichListView1.Items, Sub(i) Assert.False(i.Checked))
+            Assert.False(w.Form.CheckEdit2.Checked)
+            Wizard.Click(w.Form.CheckEdit1)
+            Assert.All(w.Form.RichListView1.Items, Sub(i) Assert.True(i.Checked))
+            Assert.True(w.Form.CheckEdit1.Checked)
+        End Using
+    End Sub
 End Class
