@@ -11,7 +11,7 @@ Public Class RegisterTests
     Public Sub Activate_RefusesAShortEmail_AndAWrongKey()
         Using w As New Wizard()
             Dim status As String = Nothing
-            Dim shortEmail, wrongKey As Wizard.Answer
+            Dim shortEmail As Wizard.Answer = Nothing, wrongKey As Wizard.Answer = Nothing
             Dim dialog As New Wizard.Answer("Product Registration", "Close",
                 Sub(f)
                     Dim register As frm_register = CType(f, frm_register)
