@@ -522,10 +522,8 @@ Namespace DevExpress.XtraBars
             MyBase.New(New ToolStripStatusLabel With {.TextAlign = ContentAlignment.MiddleLeft})
         End Sub
 
-        Public Property AutoSize As BarStaticItemSize
-            Get
-                Return BarStaticItemSize.Spring
-            End Get
+        ' Spring, the one size the forms give: the item takes the bar's spare width.
+        Public WriteOnly Property AutoSize As BarStaticItemSize
             Set(ByVal value As BarStaticItemSize)
                 CType(ToolItem, ToolStripStatusLabel).Spring = True
             End Set
