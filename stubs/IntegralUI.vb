@@ -297,6 +297,18 @@ Namespace LidorSystems.IntegralUI.Lists
             End Get
         End Property
 
+        ' Mono's ListView lays all its rows out again at each row added unless they are added
+        ' between BeginUpdate and EndUpdate, so a held layout holds them too.
+        Public Shadows Sub SuspendLayout()
+            MyBase.SuspendLayout()
+            BeginUpdate()
+        End Sub
+
+        Public Shadows Sub ResumeLayout()
+            EndUpdate()
+            MyBase.ResumeLayout()
+        End Sub
+
         Public Function GetClientRect() As Rectangle
             Return ClientRectangle
         End Function
