@@ -82,10 +82,10 @@ Partial Public Class diskcleanup
             BarStaticItem1.Caption = "Disk Volume (" & DriveCurrentScan & ")  " & defrag_progress.Position & "%"
         Else
             Progressbar_AnalyzeDrive.Position = progress.Percentage
-            BarStaticItem1.Caption = "Disk Volume (" & DriveCurrentScan & ")  " & String.Format("Fragmented {0:0.0}%", defrag_progress.Position * 8.2)
+            BarStaticItem1.Caption = "Disk Volume (" & DriveCurrentScan & ")  " & String.Format("Fragmented {0:0.0}%", progress.Percentage)
             ' CurrentHive is the row of the drive being processed. The loop that queued the
             ' handler sets it.
-            RichlistView2.Items(CurrentHive).SubItems(1).Text = String.Format("Fragmented {0:0.0}%", defrag_progress.Position * 8.2)
+            RichlistView2.Items(CurrentHive).SubItems(1).Text = String.Format("Fragmented {0:0.0}%", progress.Percentage)
         End If
         Application.DoEvents()
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class diskcleanup
     Private Sub defrag_handler()
         Try
             NeedtoWait = True
-            Progressbar_AnalyzeDrive.Position = 0
+            defrag_progress.Position = 0
             Application.DoEvents()
             Dim max As Double = defrag_progress.Position
             Application.DoEvents()
@@ -383,6 +383,7 @@ SKIPP:
             Select Case DrivetoScanType(x)
                 Case "NETWORK"
                     SCANFS = True
+                    DriverootPathName = DriveToScan(x)
                 Case "LOCAL"
                     SCANFS = False
                     DriverootPathName = DriveToScan(x)

@@ -298,8 +298,8 @@ skipfrag:
 
                         ' The saved per-drive choice is keyed by the display text written in
                         ' btn_StartScan, which is the label plus the drive name. A changed label
-                        ' or letter reads as the default 0.
-                        Dim rescandrive As Integer = DDX.Registry.RegIntegerRead("DiskClean\Rescan", subitem.Text, 0)
+                        ' or letter, or a drive never saved, reads as the default 1.
+                        Dim rescandrive As Integer = DDX.Registry.RegIntegerRead("DiskClean\Rescan", subitem.Text, 1)
 
                         If rescandrive <> 0 Then
                             item.Checked = True
@@ -310,7 +310,6 @@ skipfrag:
                         item.Checked = True
                     End If
 
-                    item.Checked = True
 
                     ' Only fixed and removable drives get the total and free size columns. Network
                     ' rows have only the name column.

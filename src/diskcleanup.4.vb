@@ -216,7 +216,6 @@ Finish_Wizard:
                 'Displays a prompt if the end result is set to prompt
                 If BarCheckItem1.Checked = False Then
                     MsgBox("The cleanup task completed successfully.", MsgBoxStyle.Information, "Complete")
-                    Exit Sub
                 Else
                     'End the application straight after completing
                     End

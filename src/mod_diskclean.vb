@@ -42,6 +42,7 @@ Module mod_diskclean
 
     Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
     Declare Function SHEmptyRecycleBin Lib "shell32.dll" Alias "SHEmptyRecycleBinA" (ByVal hWnd As Integer, ByVal pszRootPath As String, ByVal dwFlags As Integer) As Integer
+    Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As Integer) As Integer
 
 #End Region
 
@@ -246,20 +247,24 @@ Module mod_diskclean
                     li__handle = CType(mod_diskclean.SHGetFileInfo(Filename, 0, sfi, System.Runtime.InteropServices.Marshal.SizeOf(sfi), mod_diskclean.SHGFI_ICON Or mod_diskclean.SHGFI_SMALLICON), IntPtr)
 
                     ' The icon handle is read from sfi.hIcon, which the call fills because
-                    ' SHGFI_ICON is set.
-                    Dim ico As System.Drawing.Icon = System.Drawing.Icon.FromHandle(CType(sfi.hIcon, System.IntPtr))
+                    ' SHGFI_ICON is set; Finally destroys it.
+                    Using ico As System.Drawing.Icon = System.Drawing.Icon.FromHandle(CType(sfi.hIcon, System.IntPtr))
 
-                    Return ico.ToBitmap
+                        Return ico.ToBitmap
+                    End Using
 
                 Case DDXLibrary.DDX.Declares.PixelDimension.Pixel32
                     li__handle = CType(mod_diskclean.SHGetFileInfo(Filename, 0, sfi, System.Runtime.InteropServices.Marshal.SizeOf(sfi), mod_diskclean.SHGFI_ICON), IntPtr)
 
-                    Dim ico As System.Drawing.Icon = System.Drawing.Icon.FromHandle(CType(sfi.hIcon, System.IntPtr))
+                    Using ico As System.Drawing.Icon = System.Drawing.Icon.FromHandle(CType(sfi.hIcon, System.IntPtr))
 
-                    Return ico.ToBitmap
+                        Return ico.ToBitmap
+                    End Using
             End Select
         Catch ex As Exception
             Return Nothing
+        Finally
+            If sfi.hIcon <> 0 Then DestroyIcon(sfi.hIcon)
         End Try
 
     End Function

@@ -8,7 +8,9 @@ Public Class SettingsTests
         Dim left As String = Path.Combine(Path.GetTempPath(), "scan-left")
         Directory.CreateDirectory(kept)
         Directory.CreateDirectory(left)
+        Dim machine As String
         Using w As New Wizard()
+            machine = w.Form.RichListView1.Items(0).SubItems(0).Text
             w.Form.CheckEdit4.Checked = False
             Assert.Equal(0, DDXLibrary.DDX.Registry.RegIntegerRead("DiskClean", "RememberSettings", -1))
             w.Form.CheckEdit4.Checked = True
@@ -22,11 +24,14 @@ Public Class SettingsTests
         Dim rescan As String = "HKEY_CURRENT_USER\Software\talrivia\DiskClean\Rescan"
         Assert.Equal(1, Microsoft.Win32.Registry.GetValue(rescan, "Test (" & kept & ")", Nothing))
         Assert.Equal(0, Microsoft.Win32.Registry.GetValue(rescan, "Test (" & left & ")", Nothing))
+        ' This machine's first drive, as a scan with it unchecked leaves it.
+        Microsoft.Win32.Registry.SetValue(rescan, machine, 0)
         Using again As New Wizard(keepSettings:=True)
             Assert.True(again.Form.CheckEdit4.Checked)
             Assert.Equal(2, again.Form.ImageComboBoxEdit1.SelectedIndex)
             Assert.True(again.Form.BarCheckItem1.Checked)
             Assert.Equal(New Drawing.Point(123, 45), again.Form.Location)
+            Assert.False(again.Form.RichListView1.Items(0).Checked)
         End Using
     End Sub
 End Class
