@@ -13,6 +13,15 @@ Public Class Wizard
     Public ReadOnly Root As String = My.Computer.FileSystem.SpecialDirectories.Temp
 
     ''' <summary>
+    ''' Mono's registry saves a changed key on a timer 3 seconds later. Should the tests' domain
+    ''' unload while such a timer falls due, the timer thread is aborted as it sorts its timers
+    ''' and the runner hangs or fails; so the unload first lets the last saves fall due.
+    ''' </summary>
+    Shared Sub New()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Thread.Sleep(3500)
+    End Sub
+
+    ''' <summary>
     ''' A new wizard, created as the program creates it, with no settings stored before it.
     ''' </summary>
     Public Sub New(Optional ByVal keepSettings As Boolean = False)
