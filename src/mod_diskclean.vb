@@ -6,7 +6,7 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Module mod_diskclean
 
-#Region "Declarations [571-581]"
+#Region "Declarations"
     '/* ///////////////////// DIVERSE //////////////////////////////////////////////////////// */
 
     Private Const MAX_PATH As Integer = 260
