@@ -199,11 +199,11 @@ Partial Public Class diskcleanup
                                 End Try
                             Next
                         Next
-                    ' Any checked item outside "Unnecessary Files" opens the registry step and
+                    ' Any checked item outside "Unnecessary Files" starts the defragmentation and
                     ' stops processing the remaining checked items.
                     Case Else
-                        'Guides the user to the tweaking tool
-                        DefragRegistryList()
+                        'Defragments the scanned drives
+                        DefragDriveList()
                         Exit For
                 End Select
 Finish_Wizard:

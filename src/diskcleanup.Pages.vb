@@ -25,15 +25,15 @@ Partial Public Class diskcleanup
         BarStaticItem1.Caption = "Please Wait..."
         Application.DoEvents()
 
-        ' When SkipDefrag is False the registry scan runs here, after the file scan, and the drive
+        ' When SkipDefrag is False the drive analysis runs here, after the file scan, and the drive
         ' progress bar takes the place of the file-system one.
         If SkipDefrag = False Then
             Timer1.Enabled = False
             Progressbar_AnalyzeFS.Visible = False
             Progressbar_AnalyzeDrive.Visible = True
 
-            'START REGISTRY SCAN
-            AnalyzeRegistryList()
+            'START DRIVE ANALYSIS
+            AnalyzeDriveList()
 
 
         End If

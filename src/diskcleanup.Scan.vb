@@ -83,9 +83,9 @@ Partial Public Class diskcleanup
         Else
             Progressbar_AnalyzeDrive.Position = progress.Percentage
             BarStaticItem1.Caption = "Disk Volume (" & DriveCurrentScan & ")  " & String.Format("Fragmented {0:0.0}%", progress.Percentage)
-            ' CurrentHive is the row of the drive being processed. The loop that queued the
+            ' CurrentDriveRow is the row of the drive being processed. The loop that queued the
             ' handler sets it.
-            RichlistView2.Items(CurrentHive).SubItems(1).Text = String.Format("Fragmented {0:0.0}%", progress.Percentage)
+            RichlistView2.Items(CurrentDriveRow).SubItems(1).Text = String.Format("Fragmented {0:0.0}%", progress.Percentage)
         End If
         Application.DoEvents()
     End Sub
@@ -95,7 +95,7 @@ Partial Public Class diskcleanup
             NeedtoWait = True
             Progressbar_AnalyzeDrive.Position = 0
             Application.DoEvents()
-            RichlistView2.Items(CurrentHive).SubItems(1).Text = "Analyzing Fragmentation"
+            RichlistView2.Items(CurrentDriveRow).SubItems(1).Text = "Analyzing Fragmentation"
             Application.DoEvents()
             Dim max As Double = udefrag_wrapper.Udefrag.AnalyzeVolume(DriveCurrentScan, New udefrag_wrapper.UdefragCallbackDelegate(AddressOf update_analyze), New udefrag_wrapper.UdefragTerminateDelegate(AddressOf terminate))
             ' One entry is added per successful analysis, and a failed drive adds none. Example:
@@ -107,7 +107,7 @@ Partial Public Class diskcleanup
             MsgBox(ex.Message)
         End Try
         ' This sits outside the Try, so NeedtoWait is cleared after a caught failure too.
-        ' Otherwise AnalyzeRegistryList would keep looping on DoEvents.
+        ' Otherwise AnalyzeDriveList would keep looping on DoEvents.
         NeedtoWait = False
     End Sub
 
@@ -130,16 +130,16 @@ Partial Public Class diskcleanup
 
 #End Region
 
-#Region "Registry Analysis"
+#Region "Drive Analysis"
 
-    Private Sub AnalyzeRegistryList()
-        OldHive = 0
-        CurrentHive = 0
+    Private Sub AnalyzeDriveList()
+        OldDriveRow = 0
+        CurrentDriveRow = 0
         NeedtoWait = False
         Dim x As Integer
         For x = 0 To DriveToScan.Count - 1
-            ' The handlers use CurrentHive to choose which row of RichlistView2 to update.
-            CurrentHive = x
+            ' The handlers use CurrentDriveRow to choose which row of RichlistView2 to update.
+            CurrentDriveRow = x
             DriveCurrentScan = DriveToScan(x)
             lbl_progress.Text = "Please wait for the analysis to complete."
             BarStaticItem1.Caption = "Performing Fragmentation Analysis of Drive " & DriveCurrentScan
@@ -156,13 +156,13 @@ Partial Public Class diskcleanup
         BarStaticItem1.Caption = "Drive Fragmentation Analysis Complete"
     End Sub
 
-    Private Sub DefragRegistryList()
-        OldHive = 0
-        CurrentHive = 0
+    Private Sub DefragDriveList()
+        OldDriveRow = 0
+        CurrentDriveRow = 0
         NeedtoWait = False
         Dim x As Integer
         For x = 0 To DriveToScan.Count - 1
-            CurrentHive = x
+            CurrentDriveRow = x
             DriveCurrentScan = DriveToScan(x)
             BarStaticItem1.Caption = "Performing Defragmentation of Drive " & DriveCurrentScan
             BeginInvoke(New defrag_delegate(AddressOf defrag_handler))

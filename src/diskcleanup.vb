@@ -56,8 +56,8 @@ Partial Public Class diskcleanup
     Private DriverootPathName As String
     Private DriveCurrentClusterPOS As Long
     Private DriveCurrentBytePOS As Long
-    Public CurrentHive As Integer
-    Public OldHive As Integer
+    Public CurrentDriveRow As Integer
+    Public OldDriveRow As Integer
     Public NeedtoWait As Boolean
 #End Region
 End Class
