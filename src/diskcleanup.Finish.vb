@@ -256,7 +256,7 @@ Finish_Wizard:
         RegIntegerWrite("DiskClean", "UponCompletion", BarCheckItem1.Checked)
     End Sub
 
-    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_register1.Click
+    Private Sub btn_register1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_register1.Click
         frm_register.ShowDialog()
     End Sub
 

@@ -8,7 +8,7 @@ Public Class frm_register
         Common.BrowseTo(Common.Domain("register"), "", True)
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles label_recoverreg.LinkClicked
+    Private Sub label_recoverreg_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles label_recoverreg.LinkClicked
         Common.BrowseTo(Common.Domain("register-recover"), "", True)
 
     End Sub
