@@ -20,8 +20,8 @@ Partial Public Class diskcleanup
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
 
-        Dim MB As Long
-        Dim MyArray As ArrayList
+        Dim TotalBytes As Long
+        Dim LengthArray As ArrayList
         BarStaticItem1.Caption = "Please Wait..."
         Application.DoEvents()
 
@@ -75,33 +75,33 @@ Partial Public Class diskcleanup
         ' from the size lists.
         Dim totalnumoffiles As Long = (Array_Backups.Count + Array_Logs.Count + Array_MemDump.Count + Array_Temp.Count + Array_TempHelp.Count + Array_Recycle.Count)
         Dim tempsubarrayAMOUNT As ArrayList
-        ' MB adds up every entry of all six size lists and is passed as-is to ConvertBytes. As a
-        ' Long local it starts at 0, so empty lists give 0.
+        ' TotalBytes adds up every entry of all six size lists and is passed as-is to ConvertBytes.
+        ' As a Long local it starts at 0, so empty lists give 0.
         For x As Integer = 0 To 5
             Select Case x
                 Case 0
                     tempsubarrayAMOUNT = Array_Backups
-                    MyArray = Array_BackupsLength
+                    LengthArray = Array_BackupsLength
                 Case 1
                     tempsubarrayAMOUNT = Array_Logs
-                    MyArray = Array_LogsLength
+                    LengthArray = Array_LogsLength
                 Case 2
                     tempsubarrayAMOUNT = Array_MemDump
-                    MyArray = Array_MemDumpLength
+                    LengthArray = Array_MemDumpLength
                 Case 3
                     tempsubarrayAMOUNT = Array_Temp
-                    MyArray = Array_TempLength
+                    LengthArray = Array_TempLength
                 Case 4
                     tempsubarrayAMOUNT = Array_TempHelp
-                    MyArray = Array_TempHelpLength
+                    LengthArray = Array_TempHelpLength
 
                 Case 5
                     tempsubarrayAMOUNT = Array_Recycle
-                    MyArray = Array_RecycleLength
+                    LengthArray = Array_RecycleLength
                 Case Else
             End Select
-            For y As Integer = 0 To MyArray.Count - 1
-                MB += MyArray(y)
+            For y As Integer = 0 To LengthArray.Count - 1
+                TotalBytes += LengthArray(y)
             Next
 
         Next
@@ -132,7 +132,7 @@ Partial Public Class diskcleanup
         item1.SubItems.Add(subitem1)
 
         subitem1 = New Lidorsystems.IntegralUI.Lists.ListViewSubItem
-        subitem1.Text = DDX.Common.ConvertBytes(MB, 2, True) & " Total Recoverable Space"
+        subitem1.Text = DDX.Common.ConvertBytes(TotalBytes, 2, True) & " Total Recoverable Space"
         item1.SubItems.Add(subitem1)
         RichListView3.Items.Add(item1)
 skipfiles:

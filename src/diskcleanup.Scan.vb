@@ -218,7 +218,7 @@ Partial Public Class diskcleanup
     End Sub
 
 #Region "Subs"
-    Private Sub Recursive(oDir As DirectoryInfo)
+    Private Sub ScanFolder(oDir As DirectoryInfo)
         ' Any error, such as access denied on GetFiles or GetDirectories, moves on to the next
         ' statement, so unreadable folders are passed over.
         On Error Resume Next
@@ -336,7 +336,7 @@ SKIPP:
 
         For Each oSubDir In oDir.GetDirectories()
             If _terminate = False Then
-                Recursive(oSubDir)
+                ScanFolder(oSubDir)
             Else
                 Exit Sub
             End If
@@ -401,7 +401,7 @@ SKIPP:
             ' starts, so the timer shows progress.
             SCANFS = True
             Dim objInfo As DirectoryInfo = New DirectoryInfo(DriverootPathName)
-            Recursive(objInfo)
+            ScanFolder(objInfo)
             ' CurrentDrive moves the timer's row marker to the next drive.
             CurrentDrive = CurrentDrive + 1
             If _terminate Then Exit Sub
