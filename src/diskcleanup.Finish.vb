@@ -94,10 +94,10 @@ Partial Public Class diskcleanup
                 Dim title, message As String
 
                 'Defined the tile of the message box
-                title = CType(RichListView3.SelectedItem.SubItems(0), LidorSystems.IntegralUI.Lists.ListBaseSubItem).Text
+                title = RichListView3.SelectedItem.SubItems(0).Text
 
                 'Defines the message to display in the message box
-                message = CType(RichListView3.SelectedItem.SubItems(1), LidorSystems.IntegralUI.Lists.ListBaseSubItem).Text
+                message = RichListView3.SelectedItem.SubItems(1).Text
 
                 ddxMsg.DisplayLocal("   " & title & vbNewLine & vbNewLine & "   is " & message, "Fragmentation", 0, DDX.Common.GetFileImage("res_info_32x32"), MessageBoxDefaultButton.Button1, "OK", "OK", "OK")
             End If

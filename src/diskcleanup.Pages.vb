@@ -66,7 +66,6 @@ Partial Public Class diskcleanup
 
         Dim item1 As LidorSystems.IntegralUI.Lists.ListViewItem
         Dim subitem1 As LidorSystems.IntegralUI.Lists.ListViewSubItem
-        Dim group1 As LidorSystems.IntegralUI.Lists.ListViewGroup
 
 
 
@@ -74,29 +73,22 @@ Partial Public Class diskcleanup
         ' Array_TempLength. The count here comes from the name lists, and the total space comes
         ' from the size lists.
         Dim totalnumoffiles As Long = (Array_Backups.Count + Array_Logs.Count + Array_MemDump.Count + Array_Temp.Count + Array_TempHelp.Count + Array_Recycle.Count)
-        Dim tempsubarrayAMOUNT As ArrayList
         ' TotalBytes adds up every entry of all six size lists and is passed as-is to ConvertBytes.
         ' As a Long local it starts at 0, so empty lists give 0.
         For x As Integer = 0 To 5
             Select Case x
                 Case 0
-                    tempsubarrayAMOUNT = Array_Backups
                     LengthArray = Array_BackupsLength
                 Case 1
-                    tempsubarrayAMOUNT = Array_Logs
                     LengthArray = Array_LogsLength
                 Case 2
-                    tempsubarrayAMOUNT = Array_MemDump
                     LengthArray = Array_MemDumpLength
                 Case 3
-                    tempsubarrayAMOUNT = Array_Temp
                     LengthArray = Array_TempLength
                 Case 4
-                    tempsubarrayAMOUNT = Array_TempHelp
                     LengthArray = Array_TempHelpLength
 
                 Case 5
-                    tempsubarrayAMOUNT = Array_Recycle
                     LengthArray = Array_RecycleLength
                 Case Else
             End Select
@@ -119,7 +111,6 @@ Partial Public Class diskcleanup
         End Select
 
         item1 = New Lidorsystems.IntegralUI.Lists.ListViewItem
-        group1 = New Lidorsystems.IntegralUI.Lists.ListViewGroup
 
         item1.SelectedImage = DDX.Common.GetFileImage("res_16x16_highlighted")
         item1.Image = DDX.Common.GetFileImage("res_16x16_highlighted")
@@ -147,7 +138,6 @@ skipfiles:
         ' be filled in the same order, and DriveDFAnalysis needs an entry for every scanned drive.
         For i = 0 To DriveToScan.Count - 1
             item1 = New Lidorsystems.IntegralUI.Lists.ListViewItem
-            group1 = New Lidorsystems.IntegralUI.Lists.ListViewGroup
 
             item1.Image = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixels_16)
             item1.SelectedImage = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixels_16)

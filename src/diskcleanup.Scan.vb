@@ -116,7 +116,6 @@ Partial Public Class diskcleanup
             NeedtoWait = True
             defrag_progress.Position = 0
             Application.DoEvents()
-            Dim max As Double = defrag_progress.Position
             Application.DoEvents()
             _terminate = False
             udefrag_wrapper.Udefrag.DefragVolume(DriveCurrentScan, New udefrag_wrapper.UdefragCallbackDelegate(AddressOf update_defrag), New udefrag_wrapper.UdefragTerminateDelegate(AddressOf terminate))
@@ -234,7 +233,7 @@ Partial Public Class diskcleanup
                         ' desktop.ini and INFO2 are never listed as recycle-bin items.
                         If oFile.Name = "desktop.ini" Then GoTo SKIPP
                         If oFile.Name = "INFO2" Then GoTo SKIPP
-                        Array_Recycle.Add(oFile.Name.ToString())
+                        Array_Recycle.Add(oFile.Name)
                         Array_RecycleFolder.Add(oDir.FullName)
                         Array_RecycleMime.Add(GetFiletypeDescription(oFile.FullName))
                         Array_RecycleEnabled.Add("1")
@@ -247,7 +246,7 @@ Partial Public Class diskcleanup
                     If InStr(oDir.FullName, DDX.Common.SystemDrive & "RECYCLER") Then 'for cleaning of the recycle bin.
                         If oFile.Name = "desktop.ini" Then GoTo SKIPP
                         If oFile.Name = "INFO2" Then GoTo SKIPP
-                        Array_Recycle.Add(oFile.Name.ToString())
+                        Array_Recycle.Add(oFile.Name)
                         Array_RecycleFolder.Add(oDir.FullName)
                         Array_RecycleMime.Add(GetFiletypeDescription(oFile.FullName))
                         Array_RecycleEnabled.Add("1")
@@ -258,7 +257,7 @@ Partial Public Class diskcleanup
                     If InStr(oDir.FullName, DDX.Common.SystemDrive & "RECYCLED") Then 'for cleaning of the recycle bin.
                         If oFile.Name = "desktop.ini" Then GoTo SKIPP
                         If oFile.Name = "INFO2" Then GoTo SKIPP
-                        Array_Recycle.Add(oFile.Name.ToString())
+                        Array_Recycle.Add(oFile.Name)
                         Array_RecycleFolder.Add(oDir.FullName)
                         Array_RecycleMime.Add(GetFiletypeDescription(oFile.FullName))
                         Array_RecycleEnabled.Add("1")
@@ -272,7 +271,7 @@ Partial Public Class diskcleanup
             If oDir.FullName = My.Computer.FileSystem.SpecialDirectories.Temp Then
                 ' Each category keeps five parallel lists (name, folder, type, enabled, length),
                 ' always appended together so one index describes one file.
-                Array_Temp.Add(oFile.Name.ToString())
+                Array_Temp.Add(oFile.Name)
                 Array_TempFolder.Add(oDir.FullName)
                 Array_TempMime.Add(GetFiletypeDescription(oFile.FullName))
                 Array_TempEnabled.Add("1")
@@ -281,7 +280,7 @@ Partial Public Class diskcleanup
                 Select Case LCase(oFile.Extension)
                     Case ".bak", ".old", ".backup"
                         'returns Array_Backups()
-                        Array_Backups.Add(oFile.Name.ToString())
+                        Array_Backups.Add(oFile.Name)
                         Array_BackupsFolder.Add(oDir.FullName)
                         Array_BackupsMime.Add(GetFiletypeDescription(oFile.FullName))
                         Array_BackupsEnabled.Add("1")
@@ -296,7 +295,7 @@ Partial Public Class diskcleanup
                                 If InStr(LCase(oFile.Name), ".dat.log") = 0 Then
                                     If InStr(LCase(oFile.FullName), "program files") = 0 Then
                                         'returns Array_Logs()
-                                        Array_Logs.Add(oFile.Name.ToString())
+                                        Array_Logs.Add(oFile.Name)
                                         Array_LogsFolder.Add(oDir.FullName)
                                         Array_LogsMime.Add(GetFiletypeDescription(oFile.FullName))
                                         Array_LogsEnabled.Add("1")
@@ -306,21 +305,21 @@ Partial Public Class diskcleanup
                             End If
                         End If
                     Case ".dmp" 'returns Array_MemDump()
-                        Array_MemDump.Add(oFile.Name.ToString())
+                        Array_MemDump.Add(oFile.Name)
                         Array_MemDumpFolder.Add(oDir.FullName)
                         Array_MemDumpMime.Add(GetFiletypeDescription(oFile.FullName))
                         Array_MemDumpEnabled.Add("1")
                         Array_MemDumpLength.Add(oFile.Length)
                     Case ".gid"
                         'returns Array_TempHelp()
-                        Array_TempHelp.Add(oFile.Name.ToString())
+                        Array_TempHelp.Add(oFile.Name)
                         Array_TempHelpFolder.Add(oDir.FullName)
                         Array_TempHelpMime.Add(GetFiletypeDescription(oFile.FullName))
                         Array_TempHelpEnabled.Add("1")
                         Array_TempHelpLength.Add(oFile.Length)
                     Case ".tmp", ".temp", ".temporary"
                         'returns Array_Temp()
-                        Array_Temp.Add(oFile.Name.ToString())
+                        Array_Temp.Add(oFile.Name)
                         Array_TempFolder.Add(oDir.FullName)
                         Array_TempMime.Add(GetFiletypeDescription(oFile.FullName))
                         Array_TempEnabled.Add("1")
@@ -359,7 +358,7 @@ SKIPP:
                         RichlistView2.Items(CurrentDrive - 1).SubItems(1).Text = "Complete"
                         RichlistView2.Items(CurrentDrive).SubItems(1).Text = "Scanning Master File Table"
                     End If
-                    lbl_progress.Text = "Drive Geometry: " & DriverootPathName & ControlChars.NewLine & "contains " & DrivebytesPerSector & " Bytes per Sector in " & DDX.Common.CommaInteger(Val(DrivetotalNumberOfClusters * DrivesectorsPerCluster), 0) & " Total Clusters"
+                    lbl_progress.Text = "Drive Geometry: " & DriverootPathName & ControlChars.NewLine & "contains " & DrivebytesPerSector & " Bytes per Sector in " & DDX.Common.CommaInteger(DrivetotalNumberOfClusters * DrivesectorsPerCluster, 0) & " Total Clusters"
             End Select
         Catch ex As Exception
         End Try

@@ -130,7 +130,6 @@ Module mod_diskclean
             If System.IO.File.Exists(Filename) Then
                 Dim sfi As New SHFILEINFO()
                 Dim cbFileInfo As Integer
-                Dim ReturnValue As String
                 Dim MaxFilename As Integer = 259
                 Dim MaxDescription As Integer = 79
 
@@ -142,10 +141,9 @@ Module mod_diskclean
 
                 SHGetFileInfo(Filename, 0, sfi, cbFileInfo, SHGFI_TYPENAME)
 
-                ReturnValue = New String(sfi.szTypeName)
                 ' Strips the null padding; if the shell wrote no type name, the result is an empty
                 ' string rather than "Unknown".
-                Return ReturnValue.Trim(New Char() {CChar(vbNullChar)})
+                Return sfi.szTypeName.Trim(New Char() {CChar(vbNullChar)})
 
             End If
         Catch ex As Exception
@@ -225,7 +223,6 @@ Module mod_diskclean
 
 
         Dim sfi As New mod_diskclean.SHFILEINFO
-        Dim li__handle As IntPtr
 
         If My.Computer.FileSystem.FileExists(Filename) = True Then
         Else
@@ -244,7 +241,7 @@ Module mod_diskclean
             Select Case Pixel
 
                 Case DDXLibrary.DDX.Declares.PixelDimension.Pixel16
-                    li__handle = CType(mod_diskclean.SHGetFileInfo(Filename, 0, sfi, System.Runtime.InteropServices.Marshal.SizeOf(sfi), mod_diskclean.SHGFI_ICON Or mod_diskclean.SHGFI_SMALLICON), IntPtr)
+                    mod_diskclean.SHGetFileInfo(Filename, 0, sfi, System.Runtime.InteropServices.Marshal.SizeOf(sfi), mod_diskclean.SHGFI_ICON Or mod_diskclean.SHGFI_SMALLICON)
 
                     ' The icon handle is read from sfi.hIcon, which the call fills because
                     ' SHGFI_ICON is set; Finally destroys it.
@@ -254,7 +251,7 @@ Module mod_diskclean
                     End Using
 
                 Case DDXLibrary.DDX.Declares.PixelDimension.Pixel32
-                    li__handle = CType(mod_diskclean.SHGetFileInfo(Filename, 0, sfi, System.Runtime.InteropServices.Marshal.SizeOf(sfi), mod_diskclean.SHGFI_ICON), IntPtr)
+                    mod_diskclean.SHGetFileInfo(Filename, 0, sfi, System.Runtime.InteropServices.Marshal.SizeOf(sfi), mod_diskclean.SHGFI_ICON)
 
                     Using ico As System.Drawing.Icon = System.Drawing.Icon.FromHandle(CType(sfi.hIcon, System.IntPtr))
 
@@ -275,13 +272,12 @@ Module mod_diskclean
     ''' so callers get no sign of failure.
     ''' </summary>
     Public Sub EmptyRecycle()
-        Dim ret As Object
 
         Try
             ' This window handle is passed to the shell as the owner window.
             Dim hWnd As Integer = diskcleanup.DefInstance.Handle.ToInt32
 
-            ret = SHEmptyRecycleBin(hWnd, "", SHERB_NOCONFIRMATION + SHERB_NOSOUND + SHERB_NOPROGRESSUI)
+            SHEmptyRecycleBin(hWnd, "", SHERB_NOCONFIRMATION + SHERB_NOSOUND + SHERB_NOPROGRESSUI)
         Catch ex As Exception
 
         End Try

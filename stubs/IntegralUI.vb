@@ -112,7 +112,7 @@ Namespace LidorSystems.IntegralUI.Lists
         End Property
     End Class
 
-    Public Class ListBaseSubItem
+    Public Class ListViewSubItem
         Friend Owner As ListViewItem
         Private Value As String = ""
         Public Property Tag As Object
@@ -127,10 +127,6 @@ Namespace LidorSystems.IntegralUI.Lists
                 If Owner IsNot Nothing Then Owner.Native.SubItems(Owner.SubItems.IndexOf(Me)).Text = value
             End Set
         End Property
-    End Class
-
-    Public Class ListViewSubItem
-        Inherits ListBaseSubItem
     End Class
 
     Public Class ListViewItem
