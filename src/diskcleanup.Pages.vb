@@ -110,7 +110,7 @@ Partial Public Class diskcleanup
 
         End Select
 
-        item1 = New Lidorsystems.IntegralUI.Lists.ListViewItem
+        item1 = New LidorSystems.IntegralUI.Lists.ListViewItem
 
         item1.SelectedImage = DDX.Common.GetFileImage("res_16x16_highlighted")
         item1.Image = DDX.Common.GetFileImage("res_16x16_highlighted")
@@ -118,11 +118,11 @@ Partial Public Class diskcleanup
         item1.Checked = True
         ' The Tag keeps the raw count next to the comma-formatted text.
         item1.Tag = totalnumoffiles
-        subitem1 = New Lidorsystems.IntegralUI.Lists.ListViewSubItem
+        subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
         subitem1.Text = DDX.Common.CommaInteger(totalnumoffiles, 0) & " Unneeded Files"
         item1.SubItems.Add(subitem1)
 
-        subitem1 = New Lidorsystems.IntegralUI.Lists.ListViewSubItem
+        subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
         subitem1.Text = DDX.Common.ConvertBytes(TotalBytes, 2, True) & " Total Recoverable Space"
         item1.SubItems.Add(subitem1)
         RichListView3.Items.Add(item1)
@@ -137,17 +137,17 @@ skipfiles:
         ' DriveToScan, DrivetoScanLabel and DriveDFAnalysis are read at the same index. They must
         ' be filled in the same order, and DriveDFAnalysis needs an entry for every scanned drive.
         For i = 0 To DriveToScan.Count - 1
-            item1 = New Lidorsystems.IntegralUI.Lists.ListViewItem
+            item1 = New LidorSystems.IntegralUI.Lists.ListViewItem
 
             item1.Image = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixels_16)
             item1.SelectedImage = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixels_16)
             item1.Group = GetGroup("Disk Fragmentation")
 
-            subitem1 = New Lidorsystems.IntegralUI.Lists.ListViewSubItem
+            subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
             subitem1.Text = DrivetoScanLabel(i)
             item1.SubItems.Add(subitem1)
 
-            subitem1 = New Lidorsystems.IntegralUI.Lists.ListViewSubItem
+            subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
             subitem1.Text = DriveDFAnalysis.Item(i)
             item1.SubItems.Add(subitem1)
 
@@ -400,16 +400,16 @@ skipfrag:
                 DriveToScan.Add(RichListView1.Items(i).Tag)
                 DrivetoScanType.Add(RichListView1.Items(i).SubItems(0).Tag)
                 DrivetoScanLabel.Add(RichListView1.Items(i).SubItems(0).Text)
-                item1 = New Lidorsystems.IntegralUI.Lists.ListViewItem
+                item1 = New LidorSystems.IntegralUI.Lists.ListViewItem
                 item1.Image = mod_diskclean.ExtractIcon(RichListView1.Items(i).Tag, DDX.Declares.PixelDimension.Pixels_16)
                 item1.SelectedImage = mod_diskclean.ExtractIcon(RichListView1.Items(i).Tag, DDX.Declares.PixelDimension.Pixels_16)
-                subitem1 = New Lidorsystems.IntegralUI.Lists.ListViewSubItem
+                subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
                 subitem1.Text = RichListView1.Items(i).SubItems(0).Text
                 ' Keeps the first two characters of the root path, e.g. "C:\" becomes "C:".
                 item1.Tag = Strings.Left(RichListView1.Items(i).Tag, 2)
                 item1.SubItems.Add(subitem1)
 
-                subitem1 = New Lidorsystems.IntegralUI.Lists.ListViewSubItem
+                subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
                 subitem1.Text = ""
                 item1.SubItems.Add(subitem1)
 

@@ -1,5 +1,5 @@
-Imports DDXLibrary.ddx.common
-Imports DDXLibrary.ddx
+Imports DDXLibrary.DDX.Common
+Imports DDXLibrary.DDX
 
 
 Public Class frm_register
