@@ -139,8 +139,8 @@ skipfiles:
         For i = 0 To DriveToScan.Count - 1
             item1 = New LidorSystems.IntegralUI.Lists.ListViewItem
 
-            item1.Image = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixels_16)
-            item1.SelectedImage = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixels_16)
+            item1.Image = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixel16)
+            item1.SelectedImage = ExtractIcon(DriveToScan.Item(i), DDX.Declares.PixelDimension.Pixel16)
             item1.Group = GetGroup("Disk Fragmentation")
 
             subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
@@ -260,8 +260,8 @@ skipfrag:
                     drive.DriveType = IO.DriveType.Network Then
                     item = New LidorSystems.IntegralUI.Lists.ListViewItem
                     subitem = New LidorSystems.IntegralUI.Lists.ListViewSubItem
-                    item.Image = ExtractIcon(drive.Name, DDX.Declares.PixelDimension.Pixels_16)
-                    item.SelectedImage = ExtractIcon(drive.Name, DDX.Declares.PixelDimension.Pixels_16)
+                    item.Image = ExtractIcon(drive.Name, DDX.Declares.PixelDimension.Pixel16)
+                    item.SelectedImage = ExtractIcon(drive.Name, DDX.Declares.PixelDimension.Pixel16)
 
                     Dim lbl As String = drive.VolumeLabel
                     ' Shown in place of an empty volume label.
@@ -401,8 +401,8 @@ skipfrag:
                 DrivetoScanType.Add(RichListView1.Items(i).SubItems(0).Tag)
                 DrivetoScanLabel.Add(RichListView1.Items(i).SubItems(0).Text)
                 item1 = New LidorSystems.IntegralUI.Lists.ListViewItem
-                item1.Image = mod_diskclean.ExtractIcon(RichListView1.Items(i).Tag, DDX.Declares.PixelDimension.Pixels_16)
-                item1.SelectedImage = mod_diskclean.ExtractIcon(RichListView1.Items(i).Tag, DDX.Declares.PixelDimension.Pixels_16)
+                item1.Image = mod_diskclean.ExtractIcon(RichListView1.Items(i).Tag, DDX.Declares.PixelDimension.Pixel16)
+                item1.SelectedImage = mod_diskclean.ExtractIcon(RichListView1.Items(i).Tag, DDX.Declares.PixelDimension.Pixel16)
                 subitem1 = New LidorSystems.IntegralUI.Lists.ListViewSubItem
                 subitem1.Text = RichListView1.Items(i).SubItems(0).Text
                 ' Keeps the first two characters of the root path, e.g. "C:\" becomes "C:".

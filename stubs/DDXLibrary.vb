@@ -143,7 +143,6 @@ Namespace DDXLibrary.DDX
             XPIXEL = 0
             Pixel16 = 16
             Pixel32 = 32
-            Pixels_16 = Pixel16
         End Enum
     End Class
 End Namespace
