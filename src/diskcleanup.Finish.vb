@@ -99,7 +99,7 @@ Partial Public Class diskcleanup
                 'Defines the message to display in the message box
                 message = RichListView3.SelectedItem.SubItems(1).Text
 
-                ddxMsg.DisplayLocal("   " & title & vbNewLine & vbNewLine & "   is " & message, "Fragmentation", 0, DDX.Common.GetFileImage("res_info_32x32"), MessageBoxDefaultButton.Button1, "OK", "OK", "OK")
+                ddxMsg.DisplayLocal("   " & title & vbNewLine & vbNewLine & "   is " & message, "Fragmentation", ddxMsg.DDXButtons.OKOnly, DDX.Common.GetFileImage("res_info_32x32"), MessageBoxDefaultButton.Button1, "OK", "OK", "OK")
             End If
         Catch ex As Exception
             MsgBox("Please select an item from the list to view a detailed description of the problems discovered.", MsgBoxStyle.Information, "Select an Item")

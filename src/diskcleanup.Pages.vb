@@ -180,9 +180,9 @@ skipfrag:
     End Sub
 
     ''' <summary>
-    ''' Saves the window state and bounds for the next run. Minimised is saved as 0 so the form does
-    ''' not reopen minimised. A maximised window is saved as maximised but restored first, so the
-    ''' size and position written below are the normal bounds.
+    ''' Saves the window state and bounds for the next run. Minimised is saved as Normal so the form
+    ''' does not reopen minimised. A maximised window is saved as maximised but restored first, so
+    ''' the size and position written below are the normal bounds.
     ''' </summary>
     Private Sub diskclean_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim tempstate As Integer
@@ -195,11 +195,11 @@ skipfrag:
 
             Case FormWindowState.Minimized
                 Me.Visible = True
-                tempstate = 0
+                tempstate = FormWindowState.Normal
                 Me.WindowState = FormWindowState.Normal
 
             Case FormWindowState.Normal
-                tempstate = 0
+                tempstate = FormWindowState.Normal
 
         End Select
 
